@@ -1,0 +1,26 @@
+Option Explicit On
+Option Strict On
+
+Namespace My
+
+    Partial Class MyApplication
+        Private Sub MyApplication_NetworkAvailabilityChanged(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.Devices.NetworkAvailableEventArgs) Handles Me.NetworkAvailabilityChanged
+            ' Only losing the connection is reported; regaining it shows nothing.
+            If Not e.IsNetworkAvailable Then
+                MessageBox.Show("You have been disconnected.")
+            End If
+        End Sub
+
+
+        Private Sub MyApplication_UnhandledException(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs) Handles Me.UnhandledException
+            My.Application.Log.WriteException(e.Exception, TraceEventType.Error, "Unhandled Exception")
+            ' Without this the application shuts down after the handler returns; False keeps it
+            ' running.
+            e.ExitApplication = False
+            ' Left caps the shown text at 500 characters; shorter messages pass unchanged.
+            MessageBox.Show(Left(e.Exception.Message, 500), "An error has occured", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button2, MessageBoxOptions.DefaultDesktopOnly, False)
+        End Sub
+
+    End Class
+
+End Namespace
