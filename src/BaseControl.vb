@@ -1,4 +1,4 @@
-Imports ValdeLia.VallaNiaCF
+Imports ValdeLia.IWebCF
 
 ''' <summary>
 ''' Each method makes blocking service calls on the calling thread and raises its events on that
@@ -321,7 +321,7 @@ Public Class FileManagerEventArgs
     ''' The parameterless constructor keeps this default instance. The other constructor
     ''' replaces it with whatever is passed, including Nothing.
     ''' </summary>
-    Private headerField As New VallaNiaAuthenticationHeader
+    Private headerField As New IWebAuthenticationHeader
     ''' <summary>
     ''' This field is protected so subclass constructors can set it behind the read-only
     ''' FolderId. It stays -1 for DeleteFilesEventArgs and DownloadFileEventArgs, which never
@@ -335,7 +335,7 @@ Public Class FileManagerEventArgs
 
     End Sub
 
-    Public Sub New(ByVal header As VallaNiaAuthenticationHeader)
+    Public Sub New(ByVal header As IWebAuthenticationHeader)
         Me.Header = header
     End Sub
 
@@ -345,11 +345,11 @@ Public Class FileManagerEventArgs
     ''' <value></value>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Property Header() As VallaNiaAuthenticationHeader
+    Public Property Header() As IWebAuthenticationHeader
         Get
             Return Me.headerField
         End Get
-        Set(ByVal value As VallaNiaAuthenticationHeader)
+        Set(ByVal value As IWebAuthenticationHeader)
             Me.headerField = value
         End Set
     End Property
@@ -418,7 +418,7 @@ Friend Class DeleteFilesEventArgs
     ''' <param name="header"></param>
     ''' <param name="fileIds"></param>
     ''' <remarks></remarks>
-    Public Sub New(ByVal header As VallaNiaAuthenticationHeader, ByVal fileIds() As Integer)
+    Public Sub New(ByVal header As IWebAuthenticationHeader, ByVal fileIds() As Integer)
         Me.Header = header
         Me.fileIdsField = fileIds
         ' With the status empty, the Status getter falls back to the count of FileIds.
@@ -463,7 +463,7 @@ Friend Class FileTransferEventArgs
 
     Private fileNameField As String = String.Empty
 
-    Public Sub New(ByVal header As VallaNiaAuthenticationHeader, ByVal folderId As Integer, ByVal fileName As String)
+    Public Sub New(ByVal header As IWebAuthenticationHeader, ByVal folderId As Integer, ByVal fileName As String)
         Me.Header = header
         Me.folderIdField = folderId
         Me.fileNameField = fileName
@@ -501,7 +501,7 @@ Friend Class DownloadFileEventArgs
     Private fileNameField As String = String.Empty
     Private fileIdField As Integer = -1
 
-    Public Sub New(ByVal header As VallaNiaAuthenticationHeader, ByVal fileId As Integer, ByVal fileName As String)
+    Public Sub New(ByVal header As IWebAuthenticationHeader, ByVal fileId As Integer, ByVal fileName As String)
         Me.Header = header
         Me.fileIdField = fileId
         Me.fileNameField = fileName
@@ -557,7 +557,7 @@ Public Class GetFileInfoEventArgs
     ''' <param name="folderId"></param>
     ''' <param name="fileId"></param>
     ''' <remarks></remarks>
-    Public Sub New(ByVal header As VallaNiaAuthenticationHeader, ByVal folderId As Integer, ByVal fileId As Integer)
+    Public Sub New(ByVal header As IWebAuthenticationHeader, ByVal folderId As Integer, ByVal fileId As Integer)
         Me.Header = header
         Me.folderIdField = folderId
         Me.fileIdField = fileId
@@ -602,7 +602,7 @@ Public Class GetFilesEventArgs
     ''' <param name="header"></param>
     ''' <param name="folderId"></param>
     ''' <remarks></remarks>
-    Public Sub New(ByVal header As VallaNiaAuthenticationHeader, ByVal folderId As Integer)
+    Public Sub New(ByVal header As IWebAuthenticationHeader, ByVal folderId As Integer)
         folderIdField = folderId
         Me.Header = header
     End Sub
@@ -638,7 +638,7 @@ Public Class GetFoldersEventArgs
     ''' <param name="header"></param>
     ''' <param name="folderId"></param>
     ''' <remarks></remarks>
-    Public Sub New(ByVal header As VallaNiaAuthenticationHeader, ByVal folderId As Integer)
+    Public Sub New(ByVal header As IWebAuthenticationHeader, ByVal folderId As Integer)
         Me.Header = header
         folderIdField = folderId
     End Sub
@@ -672,7 +672,7 @@ Public Class NewFolderEventArgs
     ''' <param name="parentFolderId"></param>
     ''' <param name="newFolderName"></param>
     ''' <remarks></remarks>
-    Public Sub New(ByVal header As VallaNiaAuthenticationHeader, _
+    Public Sub New(ByVal header As IWebAuthenticationHeader, _
         ByVal parentFolderId As Integer, ByVal newFolderName As String)
         Me.Header = header
         ' The inherited FolderId is the parent of the folder to be created.

@@ -153,6 +153,14 @@ Namespace IWeb
 	End Class
 
 	''' <summary>
+	''' The membership element of a UserInfo reply; no member of it is read.
+	''' </summary>
+	<System.Serializable(),  _
+	 System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://webservices.DotNetNuke.com/")>  _
+	Public Class UserMembership
+	End Class
+
+	''' <summary>
 	''' Reached through UserInfo.Profile. The same rules apply as for UserInfo: property names are
 	''' element names, and absent elements leave fields at their defaults.
 	''' </summary>

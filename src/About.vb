@@ -1,0 +1,3 @@
+Public Class About
+
+End Class

@@ -1,0 +1,3 @@
+Public Class FileManagerView
+
+End Class
