@@ -10,6 +10,7 @@ Public Class LoginForm
       My.MySettings.Default.Save()
       Me.DialogResult = Windows.Forms.DialogResult.OK
       Me.Close()
+      MainForm.Connect()
    End Sub
 
    Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.Click
