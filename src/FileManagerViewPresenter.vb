@@ -158,6 +158,7 @@ Public Class FileManagerViewPresenter
     End Sub
 
     Private Sub fileCtrl_FilesReceived(ByVal sender As Object, ByVal e As GetFilesEventArgs) Handles fileCtrl.FileListReceived
+        SetStatus(e.Status, e.HasError)
         AddFilesToListView(e.Files)
 
     End Sub

@@ -28,6 +28,13 @@ Partial Class MainForm
         Me.ViewToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.FoldersToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.FileTransfersToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ActionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.RefreshToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PropertiesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.StatusToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ListPortalsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
         Me.FoldersToolStripButton = New System.Windows.Forms.ToolStripButton
         Me.ListViewToolStripButton = New System.Windows.Forms.ToolStripDropDownButton
@@ -47,7 +54,7 @@ Partial Class MainForm
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.ViewToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.ViewToolStripMenuItem, Me.ActionsToolStripMenuItem, Me.HelpToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(784, 24)
@@ -66,7 +73,7 @@ Partial Class MainForm
         '
         'ViewToolStripMenuItem
         '
-        Me.ViewToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FoldersToolStripMenuItem, Me.FileTransfersToolStripMenuItem})
+        Me.ViewToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FoldersToolStripMenuItem, Me.FileTransfersToolStripMenuItem, Me.StatusToolStripMenuItem, Me.ListPortalsToolStripMenuItem})
         Me.ViewToolStripMenuItem.Name = "ViewToolStripMenuItem"
         Me.ViewToolStripMenuItem.Text = "&View"
         '
@@ -81,6 +88,44 @@ Partial Class MainForm
         Me.FileTransfersToolStripMenuItem.Checked = True
         Me.FileTransfersToolStripMenuItem.Name = "FileTransfersToolStripMenuItem"
         Me.FileTransfersToolStripMenuItem.Text = "File &Transfers"
+        '
+        'ActionsToolStripMenuItem
+        '
+        Me.ActionsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RefreshToolStripMenuItem, Me.PropertiesToolStripMenuItem})
+        Me.ActionsToolStripMenuItem.Name = "ActionsToolStripMenuItem"
+        Me.ActionsToolStripMenuItem.Text = "&Actions"
+        '
+        'HelpToolStripMenuItem
+        '
+        Me.HelpToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AboutToolStripMenuItem})
+        Me.HelpToolStripMenuItem.Name = "HelpToolStripMenuItem"
+        Me.HelpToolStripMenuItem.Text = "&Help"
+        '
+        'RefreshToolStripMenuItem
+        '
+        Me.RefreshToolStripMenuItem.ShortcutKeys = System.Windows.Forms.Keys.F5
+        Me.RefreshToolStripMenuItem.Name = "RefreshToolStripMenuItem"
+        Me.RefreshToolStripMenuItem.Text = "&Refresh"
+        '
+        'PropertiesToolStripMenuItem
+        '
+        Me.PropertiesToolStripMenuItem.Name = "PropertiesToolStripMenuItem"
+        Me.PropertiesToolStripMenuItem.Text = "P&roperties..."
+        '
+        'StatusToolStripMenuItem
+        '
+        Me.StatusToolStripMenuItem.Name = "StatusToolStripMenuItem"
+        Me.StatusToolStripMenuItem.Text = "&Status..."
+        '
+        'ListPortalsToolStripMenuItem
+        '
+        Me.ListPortalsToolStripMenuItem.Name = "ListPortalsToolStripMenuItem"
+        Me.ListPortalsToolStripMenuItem.Text = "List &Portals"
+        '
+        'AboutToolStripMenuItem
+        '
+        Me.AboutToolStripMenuItem.Name = "AboutToolStripMenuItem"
+        Me.AboutToolStripMenuItem.Text = "&About..."
         '
         'ToolStrip1
         '
@@ -107,26 +152,31 @@ Partial Class MainForm
         'DetailsToolStripMenuItem
         '
         Me.DetailsToolStripMenuItem.Name = "DetailsToolStripMenuItem"
+        Me.DetailsToolStripMenuItem.Tag = System.Windows.Forms.View.Details
         Me.DetailsToolStripMenuItem.Text = "&Details"
         '
         'LargeIconsToolStripMenuItem
         '
         Me.LargeIconsToolStripMenuItem.Name = "LargeIconsToolStripMenuItem"
+        Me.LargeIconsToolStripMenuItem.Tag = System.Windows.Forms.View.LargeIcon
         Me.LargeIconsToolStripMenuItem.Text = "Lar&ge Icons"
         '
         'ListToolStripMenuItem
         '
         Me.ListToolStripMenuItem.Name = "ListToolStripMenuItem"
+        Me.ListToolStripMenuItem.Tag = System.Windows.Forms.View.List
         Me.ListToolStripMenuItem.Text = "&List"
         '
         'SmallIconsToolStripMenuItem
         '
         Me.SmallIconsToolStripMenuItem.Name = "SmallIconsToolStripMenuItem"
+        Me.SmallIconsToolStripMenuItem.Tag = System.Windows.Forms.View.SmallIcon
         Me.SmallIconsToolStripMenuItem.Text = "S&mall Icons"
         '
         'TileToolStripMenuItem
         '
         Me.TileToolStripMenuItem.Name = "TileToolStripMenuItem"
+        Me.TileToolStripMenuItem.Tag = System.Windows.Forms.View.Tile
         Me.TileToolStripMenuItem.Text = "T&iles"
         '
         'StatusStrip1
@@ -184,6 +234,13 @@ Partial Class MainForm
     Friend WithEvents ViewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FoldersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FileTransfersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ActionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RefreshToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PropertiesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ListPortalsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
     Friend WithEvents FoldersToolStripButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents ListViewToolStripButton As System.Windows.Forms.ToolStripDropDownButton

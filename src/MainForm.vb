@@ -4,6 +4,7 @@ Public Class MainForm
 
     Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         presenter = New FileManagerViewPresenter(Me, FileManagerView1)
+        FileManagerView1.Presenter = presenter
     End Sub
 
     ''' <summary>
@@ -21,6 +22,41 @@ Public Class MainForm
 
     Private Sub LoginToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoginToolStripMenuItem.Click
         LoginForm.ShowDialog(Me)
+    End Sub
+
+    Private Sub FoldersToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FoldersToolStripMenuItem.Click, FoldersToolStripButton.Click
+        presenter.ToggleFoldersVisible()
+    End Sub
+
+    Private Sub FileTransfersToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileTransfersToolStripMenuItem.Click
+        presenter.ToggleFileTransfersVisible()
+    End Sub
+
+    ''' <summary>
+    ''' Each view mode item carries its View in its Tag.
+    ''' </summary>
+    Private Sub ViewModeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DetailsToolStripMenuItem.Click, LargeIconsToolStripMenuItem.Click, ListToolStripMenuItem.Click, SmallIconsToolStripMenuItem.Click, TileToolStripMenuItem.Click
+        presenter.SetView(CType(CType(sender, ToolStripMenuItem).Tag, View))
+    End Sub
+
+    Private Sub StatusToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StatusToolStripMenuItem.Click
+        StatusDialog.ShowDialog(Me)
+    End Sub
+
+    Private Sub ListPortalsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListPortalsToolStripMenuItem.Click
+        presenter.ListPortals()
+    End Sub
+
+    Private Sub RefreshToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshToolStripMenuItem.Click
+        presenter.RefreshFiles()
+    End Sub
+
+    Private Sub PropertiesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PropertiesToolStripMenuItem.Click
+        presenter.BeginGetInfo()
+    End Sub
+
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
+        presenter.ShowVersion()
     End Sub
 
 End Class

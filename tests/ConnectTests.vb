@@ -1,8 +1,6 @@
 Public Class ConnectTests
     Inherits WindowTests
 
-    Private Shared ReadOnly Forms As Global.ValdeLia.My.MyProject.MyForms = Global.ValdeLia.My.MyProject.Forms
-
     <Theory>
     <InlineData(False)>
     <InlineData(True)>
@@ -14,9 +12,8 @@ Public Class ConnectTests
             Forms.LoginForm.OK.PerformClick()
 
             Assert.Contains("Connected." & Environment.NewLine, Forms.StatusDialog.StatusTextBox.Text)
-            Dim root As TreeNode = Forms.MainForm.FileManagerView1.FolderTreeView.Nodes(0)
-            Assert.Equal({"Sub"}, root.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
-            Assert.Equal({"a.txt", "b.csv"}, Forms.MainForm.FileManagerView1.FileListView.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+            Assert.Equal({"Sub"}, Names(Forms.MainForm.FileManagerView1.FolderTreeView.Nodes(0).Nodes))
+            Assert.Equal({"a.txt", "b.csv"}, Names(Forms.MainForm.FileManagerView1.FileListView))
         End Using
     End Sub
 
@@ -39,8 +36,7 @@ Public Class ConnectTests
         GetType(FileManagerViewPresenter).GetField("header", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, Nothing)
         Using portal As New Portal(), shell As New MainForm, closer As New DialogCloser
             shell.Show()
-            Dim presenter As New FileManagerViewPresenter(shell, shell.FileManagerView1)
-            presenter.RefreshFiles()
+            shell.RefreshToolStripMenuItem.PerformClick()
             Assert.Equal("No web service connection is configured.", closer.Messages.First())
             Assert.True(Forms.LoginForm.Visible)
             Forms.LoginForm.Close()

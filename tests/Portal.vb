@@ -90,4 +90,24 @@ Public MustInherit Class WindowTests
         WindowsFormsSynchronizationContext.AutoInstall = False
         Web.Util.HttpEncoder.Current = New Web.Util.HttpEncoder()
     End Sub
+
+    Friend Shared ReadOnly Forms As Global.ValdeLia.My.MyProject.MyForms = Global.ValdeLia.My.MyProject.Forms
+
+    ''' <summary>
+    ''' A shown main window, connected to the portal that the settings point at.
+    ''' </summary>
+    Friend Shared Function Connected() As MainForm
+        Dim shell As New MainForm
+        shell.Show()
+        shell.Connect()
+        Return shell
+    End Function
+
+    Friend Shared Function Names(ByVal list As ListView) As String()
+        Return list.Items.Cast(Of ListViewItem).Select(Function(item) item.Text).ToArray()
+    End Function
+
+    Friend Shared Function Names(ByVal nodes As TreeNodeCollection) As String()
+        Return nodes.Cast(Of TreeNode).Select(Function(node) node.Text).ToArray()
+    End Function
 End Class

@@ -4,6 +4,14 @@ Option Strict On
 Namespace My
 
     Partial Class MyApplication
+        Private Sub MyApplication_Startup(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
+            ' Mono's web requests post their completion to the synchronization context of the
+            ' thread that starts them, so a blocking service call made on the window thread would
+            ' wait for it forever. The window thread therefore keeps none; FileManagerView.RunWorker
+            ' gives the background workers one.
+            WindowsFormsSynchronizationContext.AutoInstall = False
+        End Sub
+
         Private Sub MyApplication_NetworkAvailabilityChanged(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.Devices.NetworkAvailableEventArgs) Handles Me.NetworkAvailabilityChanged
             ' Only losing the connection is reported; regaining it shows nothing.
             If Not e.IsNetworkAvailable Then
