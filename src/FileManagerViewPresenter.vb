@@ -164,7 +164,7 @@ Public Class FileManagerViewPresenter
     End Sub
 
     Private Sub fileCtrl_FileUploading(ByVal sender As Object, ByVal e As FileTransferEventArgs) Handles fileCtrl.FileUploading
-        currentUploads += 1
+        Threading.Interlocked.Increment(currentUploads)
         If e.HasError Then
             View.UploadBackgroundWorker.ReportProgress(0, e.Status)
         Else
@@ -173,7 +173,7 @@ Public Class FileManagerViewPresenter
     End Sub
 
     Private Sub fileCtrl_FileUploaded(ByVal sender As Object, ByVal e As FileTransferEventArgs) Handles fileCtrl.FileUploaded
-        currentUploads -= 1
+        Threading.Interlocked.Decrement(currentUploads)
         If e.HasError Then
             View.UploadBackgroundWorker.ReportProgress(0, e.Status)
         Else
@@ -183,6 +183,12 @@ Public Class FileManagerViewPresenter
 
     Private Sub fileCtrl_FolderCreated(ByVal sender As Object, ByVal e As NewFolderEventArgs) Handles fileCtrl.FolderCreated
         SetStatus(e.Status, e.HasError)
+        If (Not e.HasError) Then
+            ' Listing the parent again shows the new folder in the tree, and refreshing the files
+            ' takes the edited item out of the file list.
+            BeginGetChildFolders(GetTreeNodeByFolderId(View.FolderTreeView.Nodes(0), e.FolderId))
+            RefreshFiles()
+        End If
     End Sub
 
     ''' <summary>
@@ -537,8 +543,8 @@ Public Class FileManagerViewPresenter
 
     ''' <summary>
     ''' Throws at once if the upload limit is already reached. Otherwise it queues every file,
-    ''' starts a thread per pass while the queue is non-empty, then blocks the caller until the
-    ''' upload counter falls back to zero.
+    ''' starts a thread per pass while the queue is non-empty, then blocks the caller until those
+    ''' threads have ended and the upload counter falls back to zero.
     ''' </summary>
     Friend Sub UploadFiles(ByVal folderId As Integer, ByVal fileNames As List(Of String))
 
@@ -557,6 +563,7 @@ Public Class FileManagerViewPresenter
         End SyncLock
 
         'start the jobs
+        Dim uploadThreads As New List(Of Threading.Thread)
         While (_filesToUpload.Count > 0)
 
             While (currentUploads >= Setting_MaxUploads)
@@ -564,8 +571,13 @@ Public Class FileManagerViewPresenter
             End While
             Dim uploadThread As New Threading.Thread(AddressOf UploadFile)
             uploadThread.Start()
+            uploadThreads.Add(uploadThread)
 
         End While
+
+        ' A thread counts its upload only once it has taken the file from the queue, so the
+        ' threads themselves are waited for before the counter.
+        uploadThreads.ForEach(Sub(uploadThread) uploadThread.Join())
 
         'Do not allow any further actions until all files are done uploading
         While (Not currentUploads = 0)
@@ -609,7 +621,7 @@ Public Class FileManagerViewPresenter
         End If
     End Function
 
-    Private Function GetSelectedFolderId() As Integer
+    Friend Function GetSelectedFolderId() As Integer
         If (View.FolderTreeView.SelectedNode IsNot Nothing) Then
             Return Convert.ToInt32(View.FolderTreeView.SelectedNode.Tag)
         Else

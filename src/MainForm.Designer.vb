@@ -35,6 +35,10 @@ Partial Class MainForm
         Me.StatusToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ListPortalsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.NewFolderToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.DeleteToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.DownloadToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.UploadToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
         Me.FoldersToolStripButton = New System.Windows.Forms.ToolStripButton
         Me.ListViewToolStripButton = New System.Windows.Forms.ToolStripDropDownButton
@@ -47,6 +51,7 @@ Partial Class MainForm
         Me.ToolStripStatusLabel = New System.Windows.Forms.ToolStripStatusLabel
         Me.FileManagerView1 = New ValdeLia.FileManagerView
         Me.DownloadFileDialog = New System.Windows.Forms.SaveFileDialog
+        Me.UploadFileDialog = New System.Windows.Forms.OpenFileDialog
         Me.MenuStrip1.SuspendLayout()
         Me.ToolStrip1.SuspendLayout()
         Me.StatusStrip1.SuspendLayout()
@@ -91,7 +96,7 @@ Partial Class MainForm
         '
         'ActionsToolStripMenuItem
         '
-        Me.ActionsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RefreshToolStripMenuItem, Me.PropertiesToolStripMenuItem})
+        Me.ActionsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RefreshToolStripMenuItem, Me.PropertiesToolStripMenuItem, Me.NewFolderToolStripMenuItem, Me.DeleteToolStripMenuItem, Me.DownloadToolStripMenuItem, Me.UploadToolStripMenuItem})
         Me.ActionsToolStripMenuItem.Name = "ActionsToolStripMenuItem"
         Me.ActionsToolStripMenuItem.Text = "&Actions"
         '
@@ -126,6 +131,26 @@ Partial Class MainForm
         '
         Me.AboutToolStripMenuItem.Name = "AboutToolStripMenuItem"
         Me.AboutToolStripMenuItem.Text = "&About..."
+        '
+        'NewFolderToolStripMenuItem
+        '
+        Me.NewFolderToolStripMenuItem.Name = "NewFolderToolStripMenuItem"
+        Me.NewFolderToolStripMenuItem.Text = "&New Folder"
+        '
+        'DeleteToolStripMenuItem
+        '
+        Me.DeleteToolStripMenuItem.Name = "DeleteToolStripMenuItem"
+        Me.DeleteToolStripMenuItem.Text = "&Delete"
+        '
+        'DownloadToolStripMenuItem
+        '
+        Me.DownloadToolStripMenuItem.Name = "DownloadToolStripMenuItem"
+        Me.DownloadToolStripMenuItem.Text = "Do&wnload..."
+        '
+        'UploadToolStripMenuItem
+        '
+        Me.UploadToolStripMenuItem.Name = "UploadToolStripMenuItem"
+        Me.UploadToolStripMenuItem.Text = "&Upload..."
         '
         'ToolStrip1
         '
@@ -205,6 +230,12 @@ Partial Class MainForm
         Me.DownloadFileDialog.Filter = "All Files (*.*)|*.*"
         Me.DownloadFileDialog.Title = "Download to"
         '
+        'UploadFileDialog
+        '
+        Me.UploadFileDialog.Filter = "All Files (*.*)|*.*"
+        Me.UploadFileDialog.Multiselect = True
+        Me.UploadFileDialog.Title = "Upload"
+        '
         'MainForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -241,6 +272,10 @@ Partial Class MainForm
     Friend WithEvents StatusToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ListPortalsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NewFolderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DownloadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UploadToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
     Friend WithEvents FoldersToolStripButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents ListViewToolStripButton As System.Windows.Forms.ToolStripDropDownButton
@@ -253,5 +288,6 @@ Partial Class MainForm
     Friend WithEvents ToolStripStatusLabel As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents FileManagerView1 As ValdeLia.FileManagerView
     Friend WithEvents DownloadFileDialog As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents UploadFileDialog As System.Windows.Forms.OpenFileDialog
 
 End Class

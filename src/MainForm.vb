@@ -55,6 +55,40 @@ Public Class MainForm
         presenter.BeginGetInfo()
     End Sub
 
+    Private Sub NewFolderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewFolderToolStripMenuItem.Click
+        presenter.AddNewFolderItem()
+    End Sub
+
+    Private Sub DeleteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteToolStripMenuItem.Click
+        presenter.BeginDeleteSelectedFiles()
+    End Sub
+
+    ''' <summary>
+    ''' The selected files go into the folder of the file chosen in DownloadFileDialog, under
+    ''' their own names.
+    ''' </summary>
+    Private Sub DownloadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DownloadToolStripMenuItem.Click
+        Dim selected As ListView.SelectedListViewItemCollection = FileManagerView1.FileListView.SelectedItems
+        If selected.Count > 0 Then
+            DownloadFileDialog.FileName = selected(0).Text
+        End If
+        If DownloadFileDialog.ShowDialog(Me) = DialogResult.OK Then
+            Dim folder As String = IO.Path.GetDirectoryName(DownloadFileDialog.FileName)
+            Dim files As New Dictionary(Of Integer, String)
+            For Each item As ListViewItem In selected
+                files.Add(Convert.ToInt32(item.Tag), IO.Path.Combine(folder, item.Text))
+            Next
+            FileManagerView1.RunWorker(FileManagerView1.DownloadBackgroundWorker, files)
+        End If
+    End Sub
+
+    Private Sub UploadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UploadToolStripMenuItem.Click
+        If UploadFileDialog.ShowDialog(Me) = DialogResult.OK Then
+            Dim upload As New KeyValuePair(Of Integer, List(Of String))(presenter.GetSelectedFolderId(), UploadFileDialog.FileNames.ToList())
+            FileManagerView1.RunWorker(FileManagerView1.UploadBackgroundWorker, upload)
+        End If
+    End Sub
+
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         presenter.ShowVersion()
     End Sub

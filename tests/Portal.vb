@@ -103,6 +103,18 @@ Public MustInherit Class WindowTests
         Return shell
     End Function
 
+    ''' <summary>
+    ''' Starts a background worker as the main window does, and handles the window messages
+    ''' until it has ended.
+    ''' </summary>
+    Friend Shared Sub RunToEnd(ByVal view As FileManagerView, ByVal worker As ComponentModel.BackgroundWorker, ByVal argument As Object)
+        view.RunWorker(worker, argument)
+        Do While worker.IsBusy
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+    End Sub
+
     Friend Shared Function Names(ByVal list As ListView) As String()
         Return list.Items.Cast(Of ListViewItem).Select(Function(item) item.Text).ToArray()
     End Function
