@@ -34,7 +34,7 @@ Public Class FileManagerView
 
     Private Sub FolderTreeView_AfterSelect(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles FolderTreeView.AfterSelect
         Presenter.BeginGetChildFolders(e.Node)
-        Presenter.BeginGetFilesByFolder(Convert.ToInt32(e.Node.Tag))
+        Presenter.RefreshFiles()
     End Sub
 
     Private Sub FileListView_ColumnClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles FileListView.ColumnClick
