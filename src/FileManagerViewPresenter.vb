@@ -331,6 +331,8 @@ Public Class FileManagerViewPresenter
     End Function
 
     Friend Sub PopulateRootFolders()
+        ' Mono's TreeView keeps a removed node selected after Clear, so none is selected first.
+        View.FolderTreeView.SelectedNode = Nothing
         View.FolderTreeView.Nodes.Clear()
         Dim rootNode As New TreeNode
         ' The Tag of -1 marks the top level. GetSelectedFolderId and GetTreeNodeByFolderId use the

@@ -42,4 +42,15 @@ Public Class BrowseTests
             Assert.Equal({"a.txt", "b.csv", "c.txt"}, Names(shell.FileManagerView1.FileListView))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ConnectingAgainLeavesNoFolderSelected()
+        Using portal As New Portal(), shell As MainForm = Connected()
+            Dim tree As TreeView = shell.FileManagerView1.FolderTreeView
+            tree.SelectedNode = tree.Nodes(0).Nodes(0)
+            shell.Connect()
+            shell.RefreshToolStripMenuItem.PerformClick()
+            Assert.Equal({"a.txt", "b.csv"}, Names(shell.FileManagerView1.FileListView))
+        End Using
+    End Sub
 End Class
