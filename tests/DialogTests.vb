@@ -72,4 +72,31 @@ Public Class DialogTests
             Assert.Equal({New String("x"c, 500)}, closer.Messages)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' The program started as the framework starts it; the system then reports the network
+    ''' gone, and back.
+    ''' </summary>
+    <Fact>
+    Public Sub LosingTheNetworkSaysSoAndItsReturnSaysNothing()
+        Const hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static
+        Forms.MainForm = Nothing
+        Dim application As Object = Global.ValdeLia.My.MyProject.Application
+        Dim framework As Type = GetType(ApplicationServices.WindowsFormsApplicationBase)
+        framework.GetMethod("OnStartup", hidden).Invoke(application, {New ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)({}))})
+        framework.GetMethod("OnCreateMainForm", hidden).Invoke(application, Nothing)
+        Forms.MainForm.Show()
+        Dim system As Object = GetType(Net.NetworkInformation.NetworkChange).GetField("networkChange", hidden).GetValue(Nothing)
+        Dim raise = CType(system.GetType().GetField("AvailabilityChanged", hidden).GetValue(system), Net.NetworkInformation.NetworkAvailabilityChangedEventHandler)
+        Using closer As New DialogCloser
+            For Each available As Boolean In {False, True}
+                raise(Nothing, CType(Activator.CreateInstance(GetType(Net.NetworkInformation.NetworkAvailabilityEventArgs), hidden, Nothing, {available}, Nothing), Net.NetworkInformation.NetworkAvailabilityEventArgs))
+                Dim waited As Stopwatch = Stopwatch.StartNew()
+                Do While waited.ElapsedMilliseconds < 500
+                    Application.DoEvents()
+                Loop
+            Next
+            Assert.Equal({"You have been disconnected."}, closer.Messages)
+        End Using
+    End Sub
 End Class

@@ -10,6 +10,15 @@ Namespace My
             ' wait for it forever. The window thread therefore keeps none; FileManagerView.RunWorker
             ' gives the background workers one.
             WindowsFormsSynchronizationContext.AutoInstall = False
+            ' Mono's run-time library never raises NetworkAvailabilityChanged, so there the
+            ' system's own event is passed on to its handler, on the window thread.
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then
+                AddHandler Net.NetworkInformation.NetworkChange.NetworkAvailabilityChanged, AddressOf NetworkChange_NetworkAvailabilityChanged
+            End If
+        End Sub
+
+        Private Sub NetworkChange_NetworkAvailabilityChanged(ByVal sender As Object, ByVal e As Net.NetworkInformation.NetworkAvailabilityEventArgs)
+            MainForm.BeginInvoke(New Microsoft.VisualBasic.Devices.NetworkAvailableEventHandler(AddressOf MyApplication_NetworkAvailabilityChanged), Me, New Microsoft.VisualBasic.Devices.NetworkAvailableEventArgs(e.IsAvailable))
         End Sub
 
         Private Sub MyApplication_NetworkAvailabilityChanged(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.Devices.NetworkAvailableEventArgs) Handles Me.NetworkAvailabilityChanged
