@@ -94,6 +94,7 @@ Public Class DialogTests
                 Dim waited As Stopwatch = Stopwatch.StartNew()
                 Do While waited.ElapsedMilliseconds < 500
                     Application.DoEvents()
+                    Threading.Thread.Sleep(10)
                 Loop
             Next
             Assert.Equal({"You have been disconnected."}, closer.Messages)
