@@ -247,37 +247,38 @@ Public Class FileController
         ' "Uploading" text set just before.
         RaiseEvent FileUploading(Me, args)
         Try
-            Dim stream As New IO.FileStream(args.FileName, IO.FileMode.Open, IO.FileAccess.Read)
-            Dim size As Long
+            Using stream As New IO.FileStream(args.FileName, IO.FileMode.Open, IO.FileAccess.Read)
+                Dim size As Long
 
-            Using maxClient As WebFileManagerClient = ProxyFactory.GetProxy(Of WebFileManagerClient)("VallaNiaFileManager")
-                size = maxClient.GetMaxRequestLength(args.Header)
+                Using maxClient As WebFileManagerClient = ProxyFactory.GetProxy(Of WebFileManagerClient)("VallaNiaFileManager")
+                    size = maxClient.GetMaxRequestLength(args.Header)
 
-                ' The limit is compared in kilobytes, and / gives a fractional result. With
-                ' size 4096 the limit is 4,194,304 bytes, so a 4,194,305-byte file gives
-                ' 4096.001 and is rejected before anything is read or sent.
-                If New IO.FileInfo(args.FileName).Length / 1024 > size Then
-                    ' The same kilobyte figure is shown in megabytes, so 4096 prints as
-                    ' "4.00MB" and 3000 as "2.93MB". This branch makes no upload call, and
-                    ' FileUploaded is still raised with HasError set.
-                    args.Status = "File too large maximum request length is: " & (size / 1024).ToString("0.00") & "MB"
-                    args.HasError = True
-                Else
+                    ' The limit is compared in kilobytes, and / gives a fractional result. With
+                    ' size 4096 the limit is 4,194,304 bytes, so a 4,194,305-byte file gives
+                    ' 4096.001 and is rejected before anything is read or sent.
+                    If New IO.FileInfo(args.FileName).Length / 1024 > size Then
+                        ' The same kilobyte figure is shown in megabytes, so 4096 prints as
+                        ' "4.00MB" and 3000 as "2.93MB". This branch makes no upload call, and
+                        ' FileUploaded is still raised with HasError set.
+                        args.Status = "File too large maximum request length is: " & (size / 1024).ToString("0.00") & "MB"
+                        args.HasError = True
+                    Else
 
-                    ' The whole file is read into memory. ReadAllBytes throws IOException for
-                    ' files of 2 GB or more, and the general handler reports it.
-                    Dim data As Byte() = IO.File.ReadAllBytes(args.FileName)
+                        ' The whole file is read into memory. ReadAllBytes throws IOException for
+                        ' files of 2 GB or more, and the general handler reports it.
+                        Dim data As Byte() = IO.File.ReadAllBytes(args.FileName)
 
 
-                    Using uploadClient As WebFileTransferManagerClient = ProxyFactory.GetProxy(Of WebFileTransferManagerClient)("VallaNiaFileTransferManager")
-                        ' FolderId here is the target folder given to the
-                        ' FileTransferEventArgs constructor.
-                        uploadClient.UploadFile(args.FileName, args.FolderId, args.Header, data)
-                    End Using
+                        Using uploadClient As WebFileTransferManagerClient = ProxyFactory.GetProxy(Of WebFileTransferManagerClient)("VallaNiaFileTransferManager")
+                            ' FolderId here is the target folder given to the
+                            ' FileTransferEventArgs constructor.
+                            uploadClient.UploadFile(args.FileName, args.FolderId, args.Header, data)
+                        End Using
 
-                    args.HasError = False
-                    args.Status = String.Format("{0} Uploaded.", args.FileName)
-                End If
+                        args.HasError = False
+                        args.Status = String.Format("{0} Uploaded.", args.FileName)
+                    End If
+                End Using
             End Using
         Catch ex As Net.WebException
             ' This handler must stay ahead of the general Exception handler, because the first

@@ -20,8 +20,9 @@ Public Class FileManagerViewPresenter
     Private WithEvents fileCtrl As FileController
 
     ''' <summary>
-    ''' These counters are shared by every presenter. They rise in the Uploading and Downloading
-    ''' handlers and fall in the completed handlers. The limits below are checked against them.
+    ''' These counters are shared by every presenter. Uploads rise in UploadFiles as each thread is
+    ''' started, downloads in the Downloading handler, and both fall in the completed handlers. The
+    ''' limits below are checked against them.
     ''' </summary>
     Private Shared currentUploads As Integer = 0
     Private Shared currentDownloads As Integer = 0
@@ -164,7 +165,6 @@ Public Class FileManagerViewPresenter
     End Sub
 
     Private Sub fileCtrl_FileUploading(ByVal sender As Object, ByVal e As FileTransferEventArgs) Handles fileCtrl.FileUploading
-        Threading.Interlocked.Increment(currentUploads)
         If e.HasError Then
             View.UploadBackgroundWorker.ReportProgress(0, e.Status)
         Else
@@ -516,7 +516,7 @@ Public Class FileManagerViewPresenter
 
     ''' <summary>
     ''' Runs on its own thread and takes at most one queued item. A path that no longer exists is
-    ''' skipped without raising any event, so the upload counter does not change for it.
+    ''' skipped without raising any event, so it gives back the upload slot taken for it.
     ''' </summary>
     Private Sub UploadFile(ByVal state As Object)
         Dim locker As Object = _filesToUpload
@@ -537,6 +537,8 @@ Public Class FileManagerViewPresenter
             Dim fileName As String = fileToUpload.Value
             If (IO.File.Exists(fileName)) Then
                 fileCtrl.UploadFileAsync(New FileTransferEventArgs(GetHeader(), nextFile.Value.Key, fileName))
+            Else
+                Threading.Interlocked.Decrement(currentUploads)
             End If
         End If
 
@@ -545,8 +547,8 @@ Public Class FileManagerViewPresenter
 
     ''' <summary>
     ''' Throws at once if the upload limit is already reached. Otherwise it queues every file,
-    ''' starts a thread per pass while the queue is non-empty, then blocks the caller until those
-    ''' threads have ended and the upload counter falls back to zero.
+    ''' starts a thread for each one as soon as an upload slot is free, then blocks the caller until
+    ''' those threads have ended and the upload counter falls back to zero.
     ''' </summary>
     Friend Sub UploadFiles(ByVal folderId As Integer, ByVal fileNames As List(Of String))
 
@@ -566,19 +568,21 @@ Public Class FileManagerViewPresenter
 
         'start the jobs
         Dim uploadThreads As New List(Of Threading.Thread)
-        While (_filesToUpload.Count > 0)
+        For Each fileName As String In fileNames
 
             While (currentUploads >= Setting_MaxUploads)
                 Threading.Thread.Sleep(10)
             End While
+            ' The slot is counted before the thread starts, so the next pass already sees it.
+            Threading.Interlocked.Increment(currentUploads)
             Dim uploadThread As New Threading.Thread(AddressOf UploadFile)
             uploadThread.Start()
             uploadThreads.Add(uploadThread)
 
-        End While
+        Next
 
-        ' A thread counts its upload only once it has taken the file from the queue, so the
-        ' threads themselves are waited for before the counter.
+        ' Each thread ends with its upload; the counter also covers uploads that other file
+        ' managers started.
         uploadThreads.ForEach(Sub(uploadThread) uploadThread.Join())
 
         'Do not allow any further actions until all files are done uploading

@@ -122,6 +122,39 @@ Public Class ChangeTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' More files than the upload limit: each upload, as it starts, sees no more than ten under way,
+    ''' and as it ends it holds its local file open no more.
+    ''' </summary>
+    <Fact>
+    Public Sub UploadsKeepToTheLimitAndLetGoOfTheirFiles()
+        Using portal As New Portal(), shell As MainForm = Connected()
+            Dim view As FileManagerView = shell.FileManagerView1
+            Dim local As String = IO.Directory.CreateDirectory(IO.Path.Combine(portal.Folder, "Sub", "local")).FullName
+            Dim files As List(Of String) = Enumerable.Range(1, 30).Select(Function(i) IO.Path.Combine(local, i & ".txt")).ToList()
+            files.ForEach(Sub(file) IO.File.WriteAllText(file, file))
+            Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static
+            Dim uploads As Reflection.FieldInfo = GetType(FileManagerViewPresenter).GetField("currentUploads", Hidden)
+            Dim fileCtrl As FileController = CType(GetType(FileManagerViewPresenter).GetProperty("fileCtrl", Hidden).GetValue(view.Presenter), FileController)
+            Dim seen As New Concurrent.ConcurrentBag(Of Integer)
+            AddHandler fileCtrl.FileUploading, Sub(sender, e) seen.Add(CInt(uploads.GetValue(Nothing)))
+            Dim held As New Concurrent.ConcurrentBag(Of String)
+            AddHandler fileCtrl.FileUploaded, Sub(sender, e)
+                                                  Try
+                                                      IO.File.Open(e.FileName, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Dispose()
+                                                  Catch ex As IO.IOException
+                                                      held.Add(e.FileName)
+                                                  End Try
+                                              End Sub
+            RunToEnd(view, view.UploadBackgroundWorker, New KeyValuePair(Of Integer, List(Of String))(-1, files))
+
+            Assert.Equal(30, seen.Count)
+            Assert.InRange(seen.Max(), 1, 10)
+            Assert.Empty(held)
+            Assert.Equal(32, IO.Directory.GetFiles(portal.Folder).Length)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub AFileOverTheMaximumRequestLengthIsRefused()
         Using portal As New Portal(1024), shell As MainForm = Connected(), closer As New DialogCloser
