@@ -14,6 +14,8 @@ Public Class LoginForm
    End Sub
 
    Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.Click
+      ' The bindings have already copied each edit into the settings, so the saved ones are read back.
+      My.MySettings.Default.Reload()
       Me.DialogResult = Windows.Forms.DialogResult.Cancel
       Me.Close()
    End Sub

@@ -17,6 +17,20 @@ Public Class ConnectTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub LoginCancelKeepsTheSavedSettings()
+        Using portal As New Portal()
+            Forms.MainForm.Show()
+            Forms.LoginForm.Show()
+            Forms.LoginForm.OK.PerformClick()
+            Forms.LoginForm.Show()
+            Forms.LoginForm.UsernameTextBox.Text = "bob"
+            Forms.LoginForm.Cancel.PerformClick()
+
+            Assert.Equal("alice", Portal.Settings.Username)
+        End Using
+    End Sub
+
     <Theory>
     <InlineData("", "secret", "No Webservice address configured.")>
     <InlineData("localhost:1", "", "Blank password is not allowed.")>
