@@ -186,14 +186,15 @@ Public Class FileManagerViewPresenter
         If (Not e.HasError) Then
             ' Listing the parent again shows the new folder in the tree, and refreshing the files
             ' takes the edited item out of the file list.
-            BeginGetChildFolders(GetTreeNodeByFolderId(View.FolderTreeView.Nodes(0), e.FolderId))
+            Dim parentNode As TreeNode = GetTreeNodeByFolderId(View.FolderTreeView.Nodes(0), e.FolderId)
+            If parentNode IsNot Nothing Then BeginGetChildFolders(parentNode)
             RefreshFiles()
         End If
     End Sub
 
     ''' <summary>
-    ''' With a tree present, only the children of the node matching FolderId are replaced. Without
-    ''' one, a root node is built first.
+    ''' With a tree present, only the children of the node matching FolderId are replaced, if that
+    ''' node is still there. Without one, a root node is built first.
     ''' </summary>
     Private Sub fileCtrl_FoldersReceived(ByVal sender As Object, ByVal e As GetFoldersEventArgs) Handles fileCtrl.FolderListReceived
         SetStatus(e.Status, e.HasError)
@@ -203,7 +204,8 @@ Public Class FileManagerViewPresenter
             'Don't need to refresh the entire list
             If View.FolderTreeView.Nodes.Count > 0 Then
                 Dim thisNode As TreeNode = GetTreeNodeByFolderId(View.FolderTreeView.Nodes(0), parentFolderId)
-                AddChildFolderNodes(thisNode, e.Folders)
+                ' A folder that is no longer in the tree has no node to take the list.
+                If thisNode IsNot Nothing Then AddChildFolderNodes(thisNode, e.Folders)
             Else
                 View.FolderTreeView.Nodes.Clear()
                 Dim rootNode As New TreeNode
