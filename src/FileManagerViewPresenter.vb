@@ -356,13 +356,15 @@ Public Class FileManagerViewPresenter
     End Sub
 
     Friend Sub ReorderFileList(ByVal e As System.Windows.Forms.ColumnClickEventArgs)
-        ' Keys are compared as culture-sensitive strings, so numeric columns sort as text. For
-        ' example, "10-b.txt" comes before "9-a.txt". Two items with the same key make Add throw
-        ' ArgumentException.
+        ' Keys are compared as culture-sensitive strings. Numbers are padded with zeros to one width
+        ' first, so "0000000009-a.txt" comes before "0000000010-b.txt". Two items with the same key
+        ' make Add throw ArgumentException.
         Dim theseItems As New SortedDictionary(Of String, ListViewItem)
         For Each item As ListViewItem In View.FileListView.Items
             If (e.Column = ColumnNames.Name) Then
                 theseItems.Add(item.Text, item)
+            ElseIf (e.Column >= ColumnNames.Size) Then
+                theseItems.Add(item.SubItems(e.Column).Text.PadLeft(10, "0"c) & "-" & item.Text, item)
             Else
                 ' Appending the item name keeps equal column values distinct, so two files of the
                 ' same size do not collide.

@@ -2,7 +2,7 @@ Public Class FileListTests
     Inherits WindowTests
 
     ''' <summary>
-    ''' Keys are compared as text, so a 10-byte file sorts before a 3-byte one.
+    ''' Sizes sort by their value, so a 10-byte file comes after a 3-byte one.
     ''' </summary>
     <Fact>
     Public Sub AColumnClickSortsByThatColumn()
@@ -13,7 +13,7 @@ Public Class FileListTests
                 Dim click = Sub(column As Integer) GetType(ListView).GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {New ColumnClickEventArgs(column)})
 
                 click(3)
-                Assert.Equal({"c.txt", "b.csv", "a.txt"}, Names(list))
+                Assert.Equal({"b.csv", "a.txt", "c.txt"}, Names(list))
                 click(0)
                 Assert.Equal({"a.txt", "b.csv", "c.txt"}, Names(list))
             End Using
