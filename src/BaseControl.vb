@@ -139,14 +139,16 @@ Public Class FileController
 
             Using proxy As WebFileTransferManagerClient = ProxyFactory.GetProxy(Of WebFileTransferManagerClient)("VallaNiaFileTransferManager")
                 data = proxy.DownloadFile(args.Header, args.FileId)
-                ' A null reply writes nothing, so any existing file at FileName stays as it
-                ' was.
+                ' A null reply writes nothing and is reported as an error, so any existing file
+                ' at FileName stays as it was.
                 If Not data Is Nothing Then
                     ' WriteAllBytes needs the target directory to exist. CreateDirectory does
                     ' nothing if it already does.
                     IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(args.FileName))
                     ' An existing file at this path is overwritten.
                     IO.File.WriteAllBytes(args.FileName, data)
+                Else
+                    Throw New IO.InvalidDataException("No data was returned for " & args.FileName)
                 End If
             End Using
 
