@@ -66,13 +66,6 @@ Public Class FileManagerViewPresenter
             result = "Blank password is not allowed."
         Else
             Dim password As String = My.Settings.Password
-            Dim protocol As String
-
-            If (My.Settings.Https) Then
-                protocol = "https://"
-            Else
-                protocol = "http://"
-            End If
 
             If (My.Settings.Encrypted) Then
                 'Use client functions for this aspect of encryption.  

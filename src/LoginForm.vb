@@ -1,11 +1,5 @@
 Public Class LoginForm
    Private Sub OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK.Click
-      Dim protocol As String
-      If My.MySettings.Default.Https = True Then
-         protocol = "https://"
-      Else
-         protocol = "http://"
-      End If
       ' The bindings have already copied each edit into the settings, so this only persists them.
       My.MySettings.Default.Save()
       Me.DialogResult = Windows.Forms.DialogResult.OK
