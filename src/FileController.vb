@@ -222,8 +222,7 @@ Public Class FileController
     Friend Sub GetFileInfoAsync(ByVal args As GetFileInfoEventArgs)
         Try
             Using proxy As WebFileManagerClient = ProxyFactory.GetProxy(Of WebFileManagerClient)("VallaNiaFileManager")
-                Dim file As FileInfoDataContract = proxy.GetFileById(args.Header, args.FileId)
-                args.File = file
+                args.File = proxy.GetFileById(args.Header, args.FileId)
             End Using
         Catch ex As Exception
             ' On error File is an empty contract, never Nothing. On success HasError stays

@@ -241,8 +241,7 @@ Public Class FileManagerViewPresenter
     End Sub
 
     Friend Sub BeginGetChildFolders(ByVal node As TreeNode)
-        Dim GetFolderList As New GetFoldersEventArgs(GetHeader(), Convert.ToInt32(node.Tag))
-        fileCtrl.GetFolderListAsync(GetFolderList)
+        fileCtrl.GetFolderListAsync(New GetFoldersEventArgs(GetHeader(), Convert.ToInt32(node.Tag)))
     End Sub
 
     Friend Sub BeginGetFilesByFolder(ByVal folderId As Integer)
@@ -467,10 +466,8 @@ Public Class FileManagerViewPresenter
     Friend Sub SetStatus(ByVal status As String, ByVal hasError As Boolean)
         If (hasError) Then
             My.Application.Log.WriteEntry(status, TraceEventType.Error)
-            Dim maxLength As Integer = 400
-
             'trim message down to something that actually fits in the dialog
-            maxLength = Int32.Parse(IIf(status.Length > 400, 400, status.Length).ToString)
+            Dim maxLength As Integer = Math.Min(status.Length, 400)
 
             ' maxLength is the smaller of 400 and the message length. For example, a
             ' 1000-character error shows its first 400 characters.
@@ -516,13 +513,11 @@ Public Class FileManagerViewPresenter
     ''' skipped without raising any event, so it gives back the upload slot taken for it.
     ''' </summary>
     Private Sub UploadFile(ByVal state As Object)
-        Dim locker As Object = _filesToUpload
-
         'wait until it is our turn to read a file to upload
         Dim nextFile As KeyValuePair(Of Integer, String)? = Nothing
         ' UploadFiles locks the same queue object while enqueuing, so a dequeue never interleaves
         ' with a batch being added.
-        SyncLock (locker)
+        SyncLock (_filesToUpload)
             If (_filesToUpload.Count > 0) Then
                 nextFile = _filesToUpload.Dequeue
             End If
@@ -530,8 +525,7 @@ Public Class FileManagerViewPresenter
 
         'wait for the lock to finish so all we have to block on is the upload limit
         If (nextFile.HasValue) Then
-            Dim fileToUpload As KeyValuePair(Of Integer, String) = nextFile.Value
-            Dim fileName As String = fileToUpload.Value
+            Dim fileName As String = nextFile.Value.Value
             If (IO.File.Exists(fileName)) Then
                 fileCtrl.UploadFileAsync(New FileTransferEventArgs(GetHeader(), nextFile.Value.Key, fileName))
             Else
