@@ -151,7 +151,7 @@ Public Class FileManagerViewPresenter
 
     End Sub
 
-    Private Sub fileCtrl_FilesReceived(ByVal sender As Object, ByVal e As GetFilesEventArgs) Handles fileCtrl.FileListReceived
+    Private Sub fileCtrl_FileListReceived(ByVal sender As Object, ByVal e As GetFilesEventArgs) Handles fileCtrl.FileListReceived
         SetStatus(e.Status, e.HasError)
         AddFilesToListView(e.Files)
 
@@ -189,7 +189,7 @@ Public Class FileManagerViewPresenter
     ''' With a tree present, only the children of the node matching FolderId are replaced, if that
     ''' node is still there. Without one, a root node is built first.
     ''' </summary>
-    Private Sub fileCtrl_FoldersReceived(ByVal sender As Object, ByVal e As GetFoldersEventArgs) Handles fileCtrl.FolderListReceived
+    Private Sub fileCtrl_FolderListReceived(ByVal sender As Object, ByVal e As GetFoldersEventArgs) Handles fileCtrl.FolderListReceived
         SetStatus(e.Status, e.HasError)
         If (Not e.HasError) Then
             Dim parentFolderId As Integer = e.FolderId
