@@ -6,7 +6,6 @@ Public Class ChangeTests
     ''' with Escape. Mono edits a list item in a text box that the list's item control holds.
     ''' </summary>
     Private Shared Sub EndEdit(ByVal list As ListView, ByVal typed As String, ByVal key As Keys)
-        Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
         Dim items As Object = GetType(ListView).GetField("item_control", Hidden).GetValue(list)
         Dim box As TextBox = CType(items.GetType().GetField("edit_text_box", Hidden).GetValue(items), TextBox)
         If typed IsNot Nothing Then box.Text = typed
@@ -35,9 +34,9 @@ Public Class ChangeTests
     Public Sub TheContextMenuAddsAFolderToo()
         Using portal As New Portal(), shell As MainForm = Connected()
             Dim view As FileManagerView = shell.FileManagerView1
-            GetType(ListView).GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(view.FileListView, {New MouseEventArgs(MouseButtons.Right, 1, 20, 20, 0)})
+            GetType(ListView).GetMethod("OnMouseUp", Hidden).Invoke(view.FileListView, {New MouseEventArgs(MouseButtons.Right, 1, 20, 20, 0)})
             Assert.Equal("Add Folder", view.FileListContextMenuStrip.Items(0).Text)
-            GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(view.FileListContextMenuStrip, {New ToolStripItemClickedEventArgs(view.FileListContextMenuStrip.Items(0))})
+            GetType(ToolStrip).GetMethod("OnItemClicked", Hidden).Invoke(view.FileListContextMenuStrip, {New ToolStripItemClickedEventArgs(view.FileListContextMenuStrip.Items(0))})
             EndEdit(view.FileListView, Nothing, Keys.Escape)
 
             Assert.True(IO.Directory.Exists(IO.Path.Combine(portal.Folder, "New Folder")))
@@ -133,7 +132,6 @@ Public Class ChangeTests
             Dim local As String = IO.Directory.CreateDirectory(IO.Path.Combine(portal.Folder, "Sub", "local")).FullName
             Dim files As List(Of String) = Enumerable.Range(1, 30).Select(Function(i) IO.Path.Combine(local, i & ".txt")).ToList()
             files.ForEach(Sub(file) IO.File.WriteAllText(file, file))
-            Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static
             Dim uploads As Reflection.FieldInfo = GetType(FileManagerViewPresenter).GetField("currentUploads", Hidden)
             Dim fileCtrl As FileController = CType(GetType(FileManagerViewPresenter).GetProperty("fileCtrl", Hidden).GetValue(view.Presenter), FileController)
             Dim seen As New Concurrent.ConcurrentBag(Of Integer)

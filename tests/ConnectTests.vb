@@ -47,7 +47,7 @@ Public Class ConnectTests
 
     <Fact>
     Public Sub AnActionBeforeConnectingAsksForTheLogin()
-        GetType(FileManagerViewPresenter).GetField("header", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).SetValue(Nothing, Nothing)
+        GetType(FileManagerViewPresenter).GetField("header", Hidden).SetValue(Nothing, Nothing)
         Using portal As New Portal(), shell As New MainForm, closer As New DialogCloser
             shell.Show()
             shell.RefreshToolStripMenuItem.PerformClick()

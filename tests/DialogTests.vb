@@ -66,7 +66,7 @@ Public Class DialogTests
         Using closer As New DialogCloser
             Dim e As New ApplicationServices.UnhandledExceptionEventArgs(True, New Exception(New String("x"c, 600)))
             Dim application As Object = Global.ValdeLia.My.MyProject.Application
-            application.GetType().GetMethod("MyApplication_UnhandledException", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(application, {Nothing, e})
+            application.GetType().GetMethod("MyApplication_UnhandledException", Hidden).Invoke(application, {Nothing, e})
 
             Assert.False(e.ExitApplication)
             Assert.Equal({New String("x"c, 500)}, closer.Messages)
@@ -79,18 +79,17 @@ Public Class DialogTests
     ''' </summary>
     <Fact>
     Public Sub LosingTheNetworkSaysSoAndItsReturnSaysNothing()
-        Const hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static
         Forms.MainForm = Nothing
         Dim application As Object = Global.ValdeLia.My.MyProject.Application
         Dim framework As Type = GetType(ApplicationServices.WindowsFormsApplicationBase)
-        framework.GetMethod("OnStartup", hidden).Invoke(application, {New ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)({}))})
-        framework.GetMethod("OnCreateMainForm", hidden).Invoke(application, Nothing)
+        framework.GetMethod("OnStartup", Hidden).Invoke(application, {New ApplicationServices.StartupEventArgs(New ObjectModel.ReadOnlyCollection(Of String)({}))})
+        framework.GetMethod("OnCreateMainForm", Hidden).Invoke(application, Nothing)
         Forms.MainForm.Show()
-        Dim system As Object = GetType(Net.NetworkInformation.NetworkChange).GetField("networkChange", hidden).GetValue(Nothing)
-        Dim raise = CType(system.GetType().GetField("AvailabilityChanged", hidden).GetValue(system), Net.NetworkInformation.NetworkAvailabilityChangedEventHandler)
+        Dim system As Object = GetType(Net.NetworkInformation.NetworkChange).GetField("networkChange", Hidden).GetValue(Nothing)
+        Dim raise = CType(system.GetType().GetField("AvailabilityChanged", Hidden).GetValue(system), Net.NetworkInformation.NetworkAvailabilityChangedEventHandler)
         Using closer As New DialogCloser
             For Each available As Boolean In {False, True}
-                raise(Nothing, CType(Activator.CreateInstance(GetType(Net.NetworkInformation.NetworkAvailabilityEventArgs), hidden, Nothing, {available}, Nothing), Net.NetworkInformation.NetworkAvailabilityEventArgs))
+                raise(Nothing, CType(Activator.CreateInstance(GetType(Net.NetworkInformation.NetworkAvailabilityEventArgs), Hidden, Nothing, {available}, Nothing), Net.NetworkInformation.NetworkAvailabilityEventArgs))
                 Dim waited As Stopwatch = Stopwatch.StartNew()
                 Do While waited.ElapsedMilliseconds < 500
                     Application.DoEvents()

@@ -10,7 +10,7 @@ Public Class FileListTests
             IO.File.WriteAllText(IO.Path.Combine(portal.Folder, "c.txt"), "0123456789")
             Using shell As MainForm = Connected()
                 Dim list As ListView = shell.FileManagerView1.FileListView
-                Dim click = Sub(column As Integer) GetType(ListView).GetMethod("OnColumnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(list, {New ColumnClickEventArgs(column)})
+                Dim click = Sub(column As Integer) GetType(ListView).GetMethod("OnColumnClick", Hidden).Invoke(list, {New ColumnClickEventArgs(column)})
 
                 click(3)
                 Assert.Equal({"b.csv", "a.txt", "c.txt"}, Names(list))

@@ -63,7 +63,7 @@ Public Class DialogCloser
     Private Sub timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles timer.Tick
         For Each dialog As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList()
             ' Mono draws a message box's text itself and keeps it in this field.
-            Dim text = dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Dim text = dialog.GetType().GetField("msgbox_text", WindowTests.Hidden)
             Messages.Add(If(text Is Nothing, dialog.Text, CStr(text.GetValue(dialog))))
             dialog.DialogResult = DialogResult.Cancel
         Next
@@ -92,6 +92,12 @@ Public MustInherit Class WindowTests
     End Sub
 
     Friend Shared ReadOnly Forms As Global.ValdeLia.My.MyProject.MyForms = Global.ValdeLia.My.MyProject.Forms
+
+    ''' <summary>
+    ''' Finds the members, of the framework or of the program, that the tests reach past their
+    ''' access.
+    ''' </summary>
+    Friend Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Static
 
     ''' <summary>
     ''' A shown main window, connected to the portal that the settings point at.
